@@ -105,7 +105,7 @@ Namespace nsKitMan_v14_Data
             Me.fieldSupplierID = New clsData.tableFields("Supplier ID", 0, OleDbType.Integer, True)
             Me.fieldForecasterWeekID = New clsData.tableFields("Forecaster Week ID", 0, OleDbType.Integer, True)
             Me.fieldWeeklyPurchaseOrderNumber = New clsData.tableFields("Weekly Purchase Order Number", 0, OleDbType.Integer, True)
-            Me.fieldWeeklyPurchaseOrderNote = Nothing
+            Me.fieldWeeklyPurchaseOrderNote = New clsData.tableFields("Weekly Purchase Order Note", 0, OleDbType.WChar, False)
             ' ReDim discards any earlier array, so the slots can only be filled after this line.
             ReDim Me.arrayFields(0 To iFieldsCount - 1)
             ' Fields returns the columns in the order of the slots filled here, so code that reads
@@ -416,7 +416,7 @@ Namespace nsKitMan_v14_Data
             Me.fieldTastePanelTitleID = New clsData.tableFields("Taste Panel Title ID", 0, OleDbType.Integer, True)
             Me.fieldTastePanelTitleName = New clsData.tableFields("Taste Panel Title Name", 0, OleDbType.Integer, True)
             Me.fieldTastePanelMinimumScore = New clsData.tableFields("Taste Panel Minimum Score", 0, OleDbType.Integer, True)
-            Me.fieldTastePanelMaximumScore = Nothing
+            Me.fieldTastePanelMaximumScore = New clsData.tableFields("Taste Panel Maximum Score", 0, OleDbType.Integer, True)
             ReDim Me.arrayFields(0 To iFieldsCount - 1)
             Me.arrayFields(0) = Me.fieldTastePanelTitleID
             Me.arrayFields(1) = Me.fieldTastePanelTitleName

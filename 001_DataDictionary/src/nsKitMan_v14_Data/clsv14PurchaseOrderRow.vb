@@ -173,6 +173,13 @@ Public Class clsv14PurchaseOrderRow
         fieldOrderRowQuantityDay5 = New clsData.tableFields("Order Row Quantity Day 5", 0 , OleDbType.Integer , False )
         fieldOrderRowQuantityDay6 = New clsData.tableFields("Order Row Quantity Day 6", 0 , OleDbType.Integer , False )
         fieldOrderRowQuantityDay7 = New clsData.tableFields("Order Row Quantity Day 7", 0 , OleDbType.Integer , False )
+        fieldDeliveryQuantityDay1 = New clsData.tableFields("Delivery Quantity Day 1", 0 , OleDbType.Integer , False )
+        fieldDeliveryQuantityDay2 = New clsData.tableFields("Delivery Quantity Day 2", 0 , OleDbType.Integer , False )
+        fieldDeliveryQuantityDay3 = New clsData.tableFields("Delivery Quantity Day 3", 0 , OleDbType.Integer , False )
+        fieldDeliveryQuantityDay4 = New clsData.tableFields("Delivery Quantity Day 4", 0 , OleDbType.Integer , False )
+        fieldDeliveryQuantityDay5 = New clsData.tableFields("Delivery Quantity Day 5", 0 , OleDbType.Integer , False )
+        fieldDeliveryQuantityDay6 = New clsData.tableFields("Delivery Quantity Day 6", 0 , OleDbType.Integer , False )
+        fieldDeliveryQuantityDay7 = New clsData.tableFields("Delivery Quantity Day 7", 0 , OleDbType.Integer , False )
 
 		' 17 slots: 3 identifiers plus 7 order and 7 delivery quantities. ReDim(16) gives indices
 		' 0 to 16.

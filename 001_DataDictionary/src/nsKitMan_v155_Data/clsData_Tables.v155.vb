@@ -457,7 +457,7 @@ Public Class clsv155PurchaseTrackerPeriodDetails
 End Class
 
 Public Class clsv155SalesTrackerPeriodDetails
-    Inherits nsKitMan_v15_Data.clsv15SalesTrackerRow
+    Inherits nsKitMan_v15_Data.clsv15SalesTrackerPeriodDetails
 
     Private Const NEW_FIELDS_COUNT As Integer = 0
 

@@ -549,7 +549,7 @@ Namespace nsKitMan_v15_Data
     End Class
 
     Public Class clsv15SalesTrackerPeriodDetails
-        Inherits nsKitMan_v14_Data.clsv14SalesTrackerRow
+        Inherits nsKitMan_v14_Data.clsv14SalesTrackerPeriodDetails
 
         Private Const NEW_FIELDS_COUNT As Integer = 0
 

@@ -147,6 +147,7 @@ Public Class KitManSelectTests
             End Sub)
         mDoubleClick(oForm, "Label1")
         Assert.Equal({"Test|/data/test"}, File.ReadAllLines(sList))
+        Assert.True(oForm.Enabled, "the main window is usable again once the editor is closed")
         Assert.Equal({"Test"}, pFind(Of ComboBox)(oForm, "cboDatabase").Items.Cast(Of String)())
 
         pAnswerDialog("Database List",

@@ -146,7 +146,7 @@ Public Class frmConfig
             ' text. A failed validation leaves the file untouched and the dialog open.
             oTools.mWrite_File(sIniFileName, pCreateIni)
             ' The form has no control box, so Okay and Cancel are the only ways out.
-            Me.Dispose()
+            Me.Close()
         Else
             MessageBox.Show("Unable to complete validation - please ensure all required fields are complete", "Validation Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
@@ -154,7 +154,7 @@ Public Class frmConfig
     End Sub
 
     Private Sub butCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCancel.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub butKitManAppDir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butKitManAppDir.Click

@@ -38,7 +38,7 @@ Public Class frmCreateIni
   End Sub
 
   Private Sub butCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCancel.Click
-    Me.Dispose()
+    Me.Close()
   End Sub
 
   Private Sub butOkay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOkay.Click
@@ -59,7 +59,7 @@ Public Class frmCreateIni
         oTools.mDelete_File(sDBListFullFileName)
       End If
     End If
-    Me.Dispose()
+    Me.Close()
   End Sub
 
   Private Sub butAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butAdd.Click

@@ -16,20 +16,20 @@ Public Class IniWriterTests
             oForm.Show()
             Dim lstContents As ListBox = pFind(Of ListBox)(oForm, "lstContents")
             Dim txtContent As TextBox = pFind(Of TextBox)(oForm, "txtContent")
-            Assert.Equal({"alpha=1", "beta=2", ""}, lstContents.Items.Cast(Of String)())
+            Assert.Equal({"alpha=1", "beta=2"}, lstContents.Items.Cast(Of String)())
 
             txtContent.Text = "secret"
             mClick(oForm, "btnEncrypt")
             Assert.Equal(oTools.pEncrypt_String("secret"), txtContent.Text)
             mClick(oForm, "btnAdd")
-            Assert.Equal(oTools.pEncrypt_String("secret"), lstContents.Items(3))
+            Assert.Equal(oTools.pEncrypt_String("secret"), lstContents.Items(2))
             txtContent.Text = ""
-            lstContents.SetSelected(3, True)
+            lstContents.SetSelected(2, True)
             mClick(oForm, "btnDecrypt")
             Assert.Equal("secret", txtContent.Text)
 
             mClick(oForm, "btnOkay")
-            Assert.Equal({"alpha=1", "beta=2", "", oTools.pEncrypt_String("secret")}, File.ReadAllLines(sFile))
+            Assert.Equal({"alpha=1", "beta=2", oTools.pEncrypt_String("secret")}, File.ReadAllLines(sFile))
 
             oForm = New frmIniWriter With {.IniFilePath = sFolder, .IniFileName = "test.ini"}
             oForm.Show()

@@ -118,10 +118,10 @@ Public Class frmIniWriter
         Dim sList() As String
         sList = oDevTools.pRead_File(sFullFileName)
 
-        ' Clears first so the list is replaced by the file's lines, not appended to. An empty
-        ' array has UBound -1, so nothing is added.
+        ' Clears first so the list is replaced by the file's lines, not appended to. Stops one
+        ' short of UBound, as the last element returned by pRead_File is not a line of the file.
         Me.lstContents.Items.Clear()
-        For i As Integer = 0 To UBound(sList)
+        For i As Integer = 0 To UBound(sList) - 1
             Me.lstContents.Items.Add(sList(i))
         Next
         mCheckButtonsEnabled()

@@ -38,7 +38,7 @@ Public Class clsDevTools
     Public Function pRead_File(ByVal sFile As String) As String()
         Dim saLines() As String
 
-        If Not File.Exists(sFile) Then
+        If Not pCheck_File_Exists(sFile) Then
             Return New String() {}
         End If
         saLines = File.ReadAllLines(sFile)
@@ -73,7 +73,7 @@ Public Class clsDevTools
     ''' </summary>
     Public Function pGet_Ini_Values(ByVal sFile As String, ByVal sName As String) As String()
         Dim saLines() As String = pRead_File(sFile)
-        Dim saValues() As String = Nothing
+        Dim oValues As New List(Of String)
         Dim i As Integer = Array.IndexOf(saLines, pIni_Flag(sName))
 
         If i < 0 Then
@@ -84,15 +84,13 @@ Public Class clsDevTools
                 Exit For
             End If
             If saLines(i) <> "" Then
-                If saValues Is Nothing Then
-                    ReDim saValues(0)
-                Else
-                    ReDim Preserve saValues(saValues.Length)
-                End If
-                saValues(UBound(saValues)) = saLines(i)
+                oValues.Add(saLines(i))
             End If
         Next
-        Return saValues
+        If oValues.Count = 0 Then
+            Return Nothing
+        End If
+        Return oValues.ToArray()
     End Function
 
     ''' <summary>

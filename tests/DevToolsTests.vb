@@ -53,14 +53,24 @@ Public Class DevToolsTests
 
     <Fact>
     Public Sub KitManConfigSetsTheDatabaseDirectory()
-        oTools.mWrite_File(Path.Combine(sFolder, "kitman.ini"), {"[Paths]", "KitMan Database Directory=/old", "Logon Status=1"})
+        oTools.mWrite_File(Path.Combine(sFolder, "kitman.ini"), {"[Paths]", " ", "KitMan Database Directory=/old", "Logon Status=1"})
         Dim oConfig As New nsConfig.clsKitManConfig(sFolder)
 
         Assert.Equal("/old", oConfig.pGet_Value(nsConfig.clsKitManConfig.VALUE_DB_DIR))
         oConfig.mSet_Value(nsConfig.clsKitManConfig.VALUE_DB_DIR, "/data/live")
         oConfig.mWrite_File()
 
-        Assert.Equal({"[Paths]", "KitMan Database Directory=/data/live", "Logon Status=1", ""}, oTools.pRead_File(Path.Combine(sFolder, "kitman.ini")))
+        Assert.Equal({"[Paths]", " ", "KitMan Database Directory=/data/live", "Logon Status=1", ""}, oTools.pRead_File(Path.Combine(sFolder, "kitman.ini")))
+
+        ' A file that is not there yet is made with the value.
+        Dim sNewFolder As String = Path.Combine(sFolder, "new")
+        Directory.CreateDirectory(sNewFolder)
+        oConfig = New nsConfig.clsKitManConfig(sNewFolder)
+        Assert.Null(oConfig.pGet_Value(nsConfig.clsKitManConfig.VALUE_DB_DIR))
+        oConfig.mSet_Value(nsConfig.clsKitManConfig.VALUE_DB_DIR, "/data/live")
+        oConfig.mWrite_File()
+
+        Assert.Equal({"KitMan Database Directory=/data/live", ""}, oTools.pRead_File(Path.Combine(sNewFolder, "kitman.ini")))
     End Sub
 
     <Fact>

@@ -6,7 +6,10 @@ Namespace nsConfig
 Public Class clsConfig
     Implements IDisposable
 
-    Friend sIniContents() As String
+    ''' <summary>
+    ''' As pRead_File gives it: the lines, then one empty element.
+    ''' </summary>
+    Friend sIniContents() As String = {""}
     Friend sFullFileName As String
     Friend oTools As New clsDevTools
 
@@ -24,7 +27,6 @@ Public Class clsConfig
         'If a file has been past in, then read it in.  Otherwise it's assumed 
         'that this is a new file for creation, so keep the array empty.
         If oTools.pCheck_File_Exists(sFullFileName) Then
-            ' Otherwise sIniContents stays Nothing, and the value methods expect a loaded array.
             mRead_File()
         End If
     End Sub
@@ -42,8 +44,8 @@ Public Class clsConfig
     End Sub
 
     ''' <summary>
-    ''' Only replaces an existing line. A name not yet in the file adds nothing, and the rewritten
-    ''' line always uses a bare "=".
+    ''' Replaces the name's line, or adds one for a name not yet in the file, such as a new file.
+    ''' The line written always uses a bare "=".
     ''' </summary>
     Public Sub mSet_Value(ByVal ValueName As String, ByVal Value As String)
         Dim i As Short
@@ -59,6 +61,12 @@ Public Class clsConfig
                     End If
                 End If
             Next
+            ' Not found: the line goes in last, before the empty element that ends the array.
+            If i > sIniContents.GetUpperBound(0) Then
+                ReDim Preserve sIniContents(i)
+                sIniContents(i - 1) = ValueName & "=" & Value
+                sIniContents(i) = ""
+            End If
         Else
             MessageBox.Show("ValueName passed is blank - unable to proceed", "Incorrect ValueName", _
                 MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -116,9 +124,9 @@ Public Class clsConfig
     Private Function pGet_Value_Type(ByVal Line As String) As String
         Dim i As Integer
         i = InStr(1, Line, CONTROL_VAL_SEP)
-        ' Every value line must contain "=". The name is not trimmed, so "Name = x" yields the
-        ' name "Name ".
-        pGet_Value_Type = Left(Line, i - 1)
+        ' A line without "=" names nothing, so it gives "". The name is not trimmed, so
+        ' "Name = x" yields the name "Name ".
+        pGet_Value_Type = Left(Line, Math.Max(i - 1, 0))
     End Function
 
 End Class

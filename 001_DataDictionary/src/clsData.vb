@@ -7,7 +7,7 @@ Imports System.Data.OleDb
 Public Class clsData
 
     ''' <summary>
-    ''' One column of a table layout. Callers give its size, type and whether it is required, but
+    ''' One column of a table layout. Callers give its size, type and whether it is a key, but
     ''' only the name is read back: to build the select command and to read a row by column.
     ''' </summary>
     Public Class tableFields

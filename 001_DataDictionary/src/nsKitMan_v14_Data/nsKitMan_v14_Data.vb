@@ -233,7 +233,7 @@ Namespace nsKitMan_v14_Data
 			End Get
 		End Property
 
-		Private fieldComments As New clsData.tableFields("Comments", Nothing, OleDb.OleDbType.Integer, True)
+		Private fieldComments As New clsData.tableFields("Comments", Nothing, OleDb.OleDbType.LongVarWChar, True)
 		ReadOnly Property Comments As clsData.tableFields
 			Get
 				Return fieldComments
@@ -521,12 +521,18 @@ Namespace nsKitMan_v14_Data
 			fieldSalesTrackerPeriodID = Nothing
 			fieldForecasterServiceID = Nothing
 			fieldActualCoversDay1 = Nothing
-			fieldActualCoversDay1 = Nothing
 			fieldActualCoversDay2 = Nothing
 			fieldActualCoversDay3 = Nothing
 			fieldActualCoversDay4 = Nothing
 			fieldActualCoversDay5 = Nothing
 			fieldActualCoversDay6 = Nothing
+			fieldActualCoversDay7 = Nothing
+			fieldActualNetRevenueDay1 = Nothing
+			fieldActualNetRevenueDay2 = Nothing
+			fieldActualNetRevenueDay3 = Nothing
+			fieldActualNetRevenueDay4 = Nothing
+			fieldActualNetRevenueDay5 = Nothing
+			fieldActualNetRevenueDay6 = Nothing
 			fieldActualNetRevenueDay7 = Nothing
 		End Sub
 

@@ -56,13 +56,13 @@ Public Class clsv155NutritionalInformation
     Private fieldNutrition100gSodium As New clsData.tableFields("Nutrition/100g - Sodium", 0, OleDbType.Double)
     Private fieldVegetarian As New clsData.tableFields("Vegetarian", 0, OleDbType.Boolean)
     Private fieldVegan As New clsData.tableFields("Vegan", 0, OleDbType.Boolean)
-    Private fieldGlutenFree As New clsData.tableFields("High Fibre", 0, OleDbType.Boolean)
+    Private fieldGlutenFree As New clsData.tableFields("GlutenFree", 0, OleDbType.Boolean)
     Private fieldEggFree As New clsData.tableFields("EggFree", 0, OleDbType.Boolean)
     Private fieldDairyFree As New clsData.tableFields("DairyFree", 0, OleDbType.Boolean)
     Private fieldMayContainNuts As New clsData.tableFields("May Contain Nuts", 0, OleDbType.Boolean)
     Private fieldMayContainPork As New clsData.tableFields("May Contain Pork", 0, OleDbType.Boolean)
     Private fieldMayContainBeef As New clsData.tableFields("May Contain Beef", 0, OleDbType.Boolean)
-    Private fieldConversionFactor As New clsData.tableFields("Taste Panel Notes", 0, OleDbType.Double)
+    Private fieldConversionFactor As New clsData.tableFields("Conversion Factor", 0, OleDbType.Double)
 
     Public ReadOnly Property ProductNutritionID() As clsData.tableFields
         Get
@@ -536,7 +536,7 @@ Public Class clsv155SupplierDetails
 
     Private Const NEW_FIELDS_COUNT As Integer = 1
 
-    Private fieldCosterSupplier As New clsData.tableFields("Coster Supplier", 0, OleDbType.Boolean, True)
+    Private fieldCosterSupplier As New clsData.tableFields("Coster Supplier", 0, OleDbType.Boolean, False)
 
     Public ReadOnly Property CosterSupplier() As clsData.tableFields
         Get

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports Microsoft.Win32
 Imports DevTools
 
 ''' <summary>
@@ -80,11 +81,12 @@ Public Class KitManSelectTests
 
     <Fact>
     Public Sub SettingsAreWrittenWithHiddenPasswordsAndShownAgain()
+        File.WriteAllLines(Path.Combine(sFolder, "kitmanselectdbs.ini"), {"Moved|/data/moved"})
         Dim oForm As Form = pShowMain()
         pAnswerDialog("Configuration Settings",
             Sub(oConfig)
                 pFind(Of TextBox)(oConfig, "txtKitManAppDir").Text = "/opt/kitman"
-                pFind(Of TextBox)(oConfig, "txtKitManSelectDBListDir").Text = "/data/lists"
+                pFind(Of TextBox)(oConfig, "txtKitManSelectDBListDir").Text = sFolder
                 pFind(Of CheckBox)(oConfig, "checkAutoLogon").Checked = True
                 pFind(Of TextBox)(oConfig, "txtAutoLogonUser").Text = "chef"
                 pFind(Of TextBox)(oConfig, "txtAutoLogonPassword").Text = "pw1"
@@ -97,9 +99,12 @@ Public Class KitManSelectTests
             End Sub)
         mDoubleClick(oForm, "picClientLogo")
         mDoubleClick(oForm, "picConfig")
+        ' The list is read again from the folder just chosen.
+        Assert.Equal({"Moved"}, pFind(Of ComboBox)(oForm, "cboDatabase").Items.Cast(Of String)())
+        Assert.True(oForm.Enabled, "the main window is usable again once the settings are closed")
 
         Dim saWritten() As String = File.ReadAllLines(Path.Combine(sStart, "kitmanselect.ini"))
-        Assert.Equal({"[KitManAppDir]", "/opt/kitman", "[DBListFileDir]", "/data/lists", "[AutoLogon]", "True",
+        Assert.Equal({"[KitManAppDir]", "/opt/kitman", "[DBListFileDir]", sFolder, "[AutoLogon]", "True",
                       "[AutoLogonUser]", "chef", "[AutoLogonPassword]", oTools.pEncrypt_String("pw1"),
                       "[ProtectDBList]", "True", "[ProtectDBListPassword]", oTools.pEncrypt_String("pw2"),
                       "[ProtectConfig]", "True", "[ProtectConfigPassword]", oTools.pEncrypt_String("pw3"),
@@ -128,7 +133,7 @@ Public Class KitManSelectTests
         mDoubleClick(oForm, "picConfig")
         oForm.Close()
 
-        Assert.Equal({"/opt/kitman", "/data/lists", "chef", "pw1", "pw2", "pw3", "True"}, saShown)
+        Assert.Equal({"/opt/kitman", sFolder, "chef", "pw1", "pw2", "pw3", "True"}, saShown)
         Assert.Equal({"Unable to complete validation - please ensure all required fields are complete"}, saMessages)
         Assert.Equal(saWritten, File.ReadAllLines(Path.Combine(sStart, "kitmanselect.ini")))
     End Sub
@@ -184,6 +189,61 @@ Public Class KitManSelectTests
 
         Assert.Equal({"Incorrect password - access denied"}, saMessages)
         Assert.False(bOpened)
+    End Sub
+
+    ''' <summary>
+    ''' With the protect flag False, a stored password asks for nothing: both dialogs open.
+    ''' </summary>
+    <Fact>
+    Public Sub UnprotectedEditorsOpenThoughAPasswordIsStored()
+        Dim saOpened As New List(Of String)
+        mWrite("kitmanselect.ini", "[ProtectDBList]", "False", "[ProtectDBListPassword]", oTools.pEncrypt_String("pw"),
+               "[ProtectConfig]", "False", "[ProtectConfigPassword]", oTools.pEncrypt_String("pw"))
+        Dim oForm As Form = pShowMain()
+
+        Dim oWatch As Timer = pAnswerDialog("Database List",
+            Sub(oEditor)
+                saOpened.Add(oEditor.Text)
+                mClick(oEditor, "butCancel")
+            End Sub)
+        mDoubleClick(oForm, "Label1")
+        oWatch.Stop()
+        oWatch = pAnswerDialog("Configuration Settings",
+            Sub(oConfig)
+                saOpened.Add(oConfig.Text)
+                mClick(oConfig, "butCancel")
+            End Sub)
+        mDoubleClick(oForm, "picClientLogo")
+        mDoubleClick(oForm, "picConfig")
+        oWatch.Stop()
+        oForm.Close()
+
+        Assert.Equal({"Database List", "Configuration Settings"}, saOpened)
+    End Sub
+
+    ''' <summary>
+    ''' The registry settings keep the passwords encrypted, as kitmanselect.ini does, and give
+    ''' them back as they were set.
+    ''' </summary>
+    <Fact>
+    Public Sub RegistrySettingsKeepThePasswordsEncrypted()
+        Using oSettings As New KitManSelect.nsMinoza_Reg.clsRegKitManSelect
+            oSettings.ValueAutoLogonPassword = "pw1"
+            oSettings.ValueProtectIniPassword = "pw2"
+            oSettings.ValueProtectConfigPassword = "pw3"
+            oSettings.UpdateRegistryValues()
+        End Using
+        Try
+            Using oKey As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\MinozaAssociatesLimited\KitManSelect")
+                Assert.Equal({oTools.pEncrypt_String("pw1"), oTools.pEncrypt_String("pw2"), oTools.pEncrypt_String("pw3")},
+                             {oKey.GetValue("AutoLogonPassword"), oKey.GetValue("ProtectIniPassword"), oKey.GetValue("ProtectConfigPassword")})
+            End Using
+            Using oSettings As New KitManSelect.nsMinoza_Reg.clsRegKitManSelect
+                Assert.Equal({"pw1", "pw2", "pw3"}, {oSettings.ValueAutoLogonPassword, oSettings.ValueProtectIniPassword, oSettings.ValueProtectConfigPassword})
+            End Using
+        Finally
+            Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\MinozaAssociatesLimited\KitManSelect")
+        End Try
     End Sub
 
 End Class

@@ -139,26 +139,24 @@ Public Class frmMain
     Dim saFileArr() As String = oTools.pGet_Ini_Values("kitmanselect.ini", "ProtectDBList")
     Dim saPasswordArr() As String = oTools.pGet_Ini_Values("kitmanselect.ini", "ProtectDBListPassword")
 
-    ' If either setting is missing, the list editor opens without a password.
-    If (Not IsNothing(saFileArr)) And (Not IsNothing(saPasswordArr)) Then
-      ' Throws InvalidCastException unless the value converts to Boolean, such as "True" or
-      ' "False".
-      If (CType(saFileArr(0), Boolean)) Then
-        Dim sPassword As String
+    ' Unless both settings are there and the flag is True, the list editor opens without a
+    ' password. The flag throws InvalidCastException unless it converts to Boolean, such as
+    ' "True" or "False".
+    If (Not IsNothing(saFileArr)) AndAlso (Not IsNothing(saPasswordArr)) AndAlso (CType(saFileArr(0), Boolean)) Then
+      Dim sPassword As String
 
-        sPassword = oTools.pGet_Password("Password Required", "Please enter the required password:", "*")
+      sPassword = oTools.pGet_Password("Password Required", "Please enter the required password:", "*")
 
-        ' An empty entry is taken as a cancel and shows no message.
-        If sPassword <> "" Then
-          If sPassword = oTools.pDecrypt_String(saPasswordArr(0)) Then
-            Dim myCreateIni As New frmCreateIni
+      ' An empty entry is taken as a cancel and shows no message.
+      If sPassword <> "" Then
+        If sPassword = oTools.pDecrypt_String(saPasswordArr(0)) Then
+          Dim myCreateIni As New frmCreateIni
 
-            myCreateIni.ShowDialog()
-            ' Reloaded because the dialog may have changed or deleted the list file.
-            mRead_DBList()
-          Else
-            MessageBox.Show("Incorrect password - access denied", "Incorrect Password", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-          End If
+          myCreateIni.ShowDialog()
+          ' Reloaded because the dialog may have changed or deleted the list file.
+          mRead_DBList()
+        Else
+          MessageBox.Show("Incorrect password - access denied", "Incorrect Password", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
       End If
     Else
@@ -177,22 +175,20 @@ Public Class frmMain
     Dim saFileArr() As String = oTools.pGet_Ini_Values("kitmanselect.ini", "ProtectConfig")
     Dim saPasswordArr() As String = oTools.pGet_Ini_Values("kitmanselect.ini", "ProtectConfigPassword")
 
-    If (Not IsNothing(saFileArr)) And (Not IsNothing(saPasswordArr)) Then
-      If (CType(saFileArr(0), Boolean)) Then
-        Dim sPassword As String
+    If (Not IsNothing(saFileArr)) AndAlso (Not IsNothing(saPasswordArr)) AndAlso (CType(saFileArr(0), Boolean)) Then
+      Dim sPassword As String
 
-        sPassword = oTools.pGet_Password("Password Required", "Please enter the required password:", "*")
+      sPassword = oTools.pGet_Password("Password Required", "Please enter the required password:", "*")
 
-        If sPassword <> "" Then
-          If sPassword = oTools.pDecrypt_String(saPasswordArr(0)) Then
-            ' Hidden again; only a double-click on the logo reveals it.
-            picConfig.Visible = False
-            Dim frmMyConfig As New frmConfig
-            frmMyConfig.ShowDialog()
-            mRead_DBList()
-          Else
-            MessageBox.Show("Incorrect password - access denied", "Incorrect Password", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-          End If
+      If sPassword <> "" Then
+        If sPassword = oTools.pDecrypt_String(saPasswordArr(0)) Then
+          ' Hidden again; only a double-click on the logo reveals it.
+          picConfig.Visible = False
+          Dim frmMyConfig As New frmConfig
+          frmMyConfig.ShowDialog()
+          mRead_DBList()
+        Else
+          MessageBox.Show("Incorrect password - access denied", "Incorrect Password", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
       End If
     Else

@@ -75,6 +75,12 @@ Namespace nsMinoza_Reg
         Private regvalProtectConfig As String
         Private regvalProtectConfigPassword As String
 
+        ''' <summary>
+        ''' Encrypts the three passwords for the registry and decrypts them when read, as
+        ''' kitmanselect.ini keeps them.
+        ''' </summary>
+        Private oTools As New DevTools.clsDevTools
+
         Public Sub New()
             clsRegistryMinozaTopLevel = New clsRegMinozaTopLevel
             regkeyMinozaTopLevel = clsRegistryMinozaTopLevel.KeyOAL
@@ -92,11 +98,11 @@ Namespace nsMinoza_Reg
             Me.regvalShowAdminLogonDetails = CType(regkeyKitManSelectTopLevel.GetValue(valnameShowAdminLogonDetails, ""), String)
             Me.regvalAutoLogon = CType(regkeyKitManSelectTopLevel.GetValue(valnameAutoLogon, ""), String)
             Me.regvalAutoLogonUser = CType(regkeyKitManSelectTopLevel.GetValue(valnameAutoLogonUser, ""), String)
-            Me.regvalAutoLogonPassword = CType(regkeyKitManSelectTopLevel.GetValue(valnameAutoLogonPassword, ""), String)
+            Me.regvalAutoLogonPassword = oTools.pDecrypt_String(CType(regkeyKitManSelectTopLevel.GetValue(valnameAutoLogonPassword, ""), String))
             Me.regvalProtectIni = CType(regkeyKitManSelectTopLevel.GetValue(valnameProtectIni, ""), String)
-            Me.regvalProtectIniPassword = CType(regkeyKitManSelectTopLevel.GetValue(valnameProtectIniPassword, ""), String)
+            Me.regvalProtectIniPassword = oTools.pDecrypt_String(CType(regkeyKitManSelectTopLevel.GetValue(valnameProtectIniPassword, ""), String))
             Me.regvalProtectConfig = CType(regkeyKitManSelectTopLevel.GetValue(valnameProtectConfig, ""), String)
-            Me.regvalProtectConfigPassword = CType(regkeyKitManSelectTopLevel.GetValue(valnameProtectConfigPassword, ""), String)
+            Me.regvalProtectConfigPassword = oTools.pDecrypt_String(CType(regkeyKitManSelectTopLevel.GetValue(valnameProtectConfigPassword, ""), String))
         End Sub
 
 
@@ -199,8 +205,8 @@ Namespace nsMinoza_Reg
 
         ''' <summary>
         ''' Writes all ten values back as string values, overwriting what is stored, including
-        ''' values left unchanged. A field set to Nothing makes SetValue throw partway through,
-        ''' after the earlier values have already been written.
+        ''' values left unchanged, the passwords encrypted. A field set to Nothing makes SetValue
+        ''' throw partway through, after the earlier values have already been written.
         ''' </summary>
         Public Sub UpdateRegistryValues()
             regkeyKitManSelectTopLevel.SetValue(Me.valnameKitManAppDir, Me.regvalKitManAppDir)
@@ -208,18 +214,19 @@ Namespace nsMinoza_Reg
             regkeyKitManSelectTopLevel.SetValue(Me.valnameShowAdminLogonDetails, Me.regvalShowAdminLogonDetails)
             regkeyKitManSelectTopLevel.SetValue(Me.valnameAutoLogon, Me.regvalAutoLogon)
             regkeyKitManSelectTopLevel.SetValue(Me.valnameAutoLogonUser, Me.regvalAutoLogonUser)
-            regkeyKitManSelectTopLevel.SetValue(Me.valnameAutoLogonPassword, Me.regvalAutoLogonPassword)
+            regkeyKitManSelectTopLevel.SetValue(Me.valnameAutoLogonPassword, oTools.pEncrypt_String(Me.regvalAutoLogonPassword))
             regkeyKitManSelectTopLevel.SetValue(Me.valnameProtectIni, Me.regvalProtectIni)
-            regkeyKitManSelectTopLevel.SetValue(Me.valnameProtectIniPassword, Me.regvalProtectIniPassword)
+            regkeyKitManSelectTopLevel.SetValue(Me.valnameProtectIniPassword, oTools.pEncrypt_String(Me.regvalProtectIniPassword))
             regkeyKitManSelectTopLevel.SetValue(Me.valnameProtectConfig, Me.regvalProtectConfig)
-            regkeyKitManSelectTopLevel.SetValue(Me.valnameProtectConfigPassword, Me.regvalProtectConfigPassword)
+            regkeyKitManSelectTopLevel.SetValue(Me.valnameProtectConfigPassword, oTools.pEncrypt_String(Me.regvalProtectConfigPassword))
         End Sub
 
         ''' <summary>
-        ''' Only drops the reference to the top-level helper; the registry key fields are left as
-        ''' they are.
+        ''' Closes both registry keys and drops the reference to the top-level helper.
         ''' </summary>
         Public Sub Dispose() Implements System.IDisposable.Dispose
+            Me.regkeyKitManSelectTopLevel.Close()
+            Me.regkeyMinozaTopLevel.Close()
             Me.clsRegistryMinozaTopLevel = Nothing
         End Sub
     End Class

@@ -89,7 +89,6 @@ Public Class frmIniWriter
     End Sub
 
     Private Sub frmIniWriter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim oDevTools As New clsDevTools
         mCheckButtonsEnabled()
         ' Filling these boxes raises their TextChanged handlers, which load the file if it exists.
         If sIniFileName <> "" Then
@@ -98,7 +97,6 @@ Public Class frmIniWriter
         If sIniFilePath <> "" Then
             Me.txtIniFileLocation.Text = sIniFilePath
         End If
-        Dim sFullFile As String = oDevTools.pMaybe_Add_Slash(Me.txtIniFileLocation.Text) & Me.txtIniFileName.Text
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click

@@ -54,7 +54,7 @@ Public Class clsConfig
             For i = 0 To sIniContents.GetUpperBound(0)
                 If sIniContents(i) <> "" Then
                     If pLine_Type(sIniContents(i)) = LINE_VALUE Then
-                        If pGet_Value_Type(sIniContents(i)) = ValueName Then
+                        If pGet_Value_Name(sIniContents(i)) = ValueName Then
                             sIniContents(i) = ValueName & "=" & Value
                             Exit For
                         End If
@@ -85,7 +85,7 @@ Public Class clsConfig
             For i = 0 To sIniContents.GetUpperBound(0)
                 If sIniContents(i) <> "" Then
                     If pLine_Type(sIniContents(i)) = LINE_VALUE Then
-                        If pGet_Value_Type(sIniContents(i)) = ValueName Then
+                        If pGet_Value_Name(sIniContents(i)) = ValueName Then
                             j = InStr(1, sIniContents(i), CONTROL_VAL_SEP)
                             pGet_Value = Right(sIniContents(i), Len(sIniContents(i)) - j)
                             Exit For
@@ -121,12 +121,12 @@ Public Class clsConfig
         End If
     End Function
 
-    Private Function pGet_Value_Type(ByVal Line As String) As String
+    Private Function pGet_Value_Name(ByVal Line As String) As String
         Dim i As Integer
         i = InStr(1, Line, CONTROL_VAL_SEP)
         ' A line without "=" names nothing, so it gives "". The name is not trimmed, so
         ' "Name = x" yields the name "Name ".
-        pGet_Value_Type = Left(Line, Math.Max(i - 1, 0))
+        pGet_Value_Name = Left(Line, Math.Max(i - 1, 0))
     End Function
 
 End Class

@@ -5,7 +5,7 @@ Namespace nsConfig
 Public Class clsKitManSelectConfig
     Inherits clsConfig
 
-    Private Const VALUE_KITMAN_ADD_DIR As String = "KitMan Application Directory"
+    Private Const VALUE_KITMAN_APP_DIR As String = "KitMan Application Directory"
     Private Const VALUE_DB_LIST_DIR As String = "Database List Directory"
     Private Const VALUE_AUTO_LOGON As String = "Auto Logon"
     Private Const VALUE_AUTO_LOGON_USER As String = "Auto Logon User"
@@ -23,9 +23,9 @@ Public Class clsKitManSelectConfig
     End Sub
 
     ''' <summary>
-    ''' Visual Basic names ignore case, so this shadows Dispose. It only forwards to the base.
+    ''' Shadows the base Dispose and only forwards to it.
     ''' </summary>
-    Public Shadows Sub dispose()
+    Public Shadows Sub Dispose()
         MyBase.Dispose()
     End Sub
 

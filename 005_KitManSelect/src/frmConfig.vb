@@ -127,21 +127,21 @@ Public Class frmConfig
     End Sub
 
     Private Sub butOkay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOkay.Click
-        Dim sOut As Boolean
+        Dim bValid As Boolean
 
-        sOut = True
+        bValid = True
 
         ' Auto logon needs both a user name and a password. Unchecked options are not validated
         ' because their text is blanked when they are unchecked.
         If (checkAutoLogon.CheckState = CheckState.Checked) AndAlso ((txtAutoLogonUser.Text = "") Or (txtAutoLogonPassword.Text = "")) Then
-            sOut = False
+            bValid = False
         End If
 
-        If (checkProtectDBList.CheckState = CheckState.Checked) AndAlso (txtProtectDBListPassword.Text = "") Then sOut = False
+        If (checkProtectDBList.CheckState = CheckState.Checked) AndAlso (txtProtectDBListPassword.Text = "") Then bValid = False
 
-        If (checkProtectConfig.CheckState = CheckState.Checked) AndAlso (txtProtectConfigPassword.Text = "") Then sOut = False
+        If (checkProtectConfig.CheckState = CheckState.Checked) AndAlso (txtProtectConfigPassword.Text = "") Then bValid = False
 
-        If sOut Then
+        If bValid Then
             ' The file is rewritten in full, and only after every enabled option has its required
             ' text. A failed validation leaves the file untouched and the dialog open.
             oTools.mWrite_File(sIniFileName, pCreateIni)

@@ -44,7 +44,7 @@ Public Class frmCreateIni
   Private Sub butOkay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOkay.Click
     ' The upper bound is Count-1, so with no items this is an empty array, and it is never
     ' written.
-    Dim saFileContents(-1 + lstDatabase.Items.Count) As String
+    Dim saFileContents(lstDatabase.Items.Count - 1) As String
     Dim iLoopCounter As Integer
 
     If lstDatabase.Items.Count > 0 Then

@@ -136,13 +136,13 @@ Public Class frmMain
   End Sub
 
   Private Sub Label1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label1.DoubleClick
-    Dim saFileArr() As String = oTools.pGet_Ini_Values("kitmanselect.ini", "ProtectDBList")
+    Dim saProtectArr() As String = oTools.pGet_Ini_Values("kitmanselect.ini", "ProtectDBList")
     Dim saPasswordArr() As String = oTools.pGet_Ini_Values("kitmanselect.ini", "ProtectDBListPassword")
 
     ' Unless both settings are there and the flag is True, the list editor opens without a
     ' password. The flag throws InvalidCastException unless it converts to Boolean, such as
     ' "True" or "False".
-    If (Not IsNothing(saFileArr)) AndAlso (Not IsNothing(saPasswordArr)) AndAlso (CType(saFileArr(0), Boolean)) Then
+    If (Not IsNothing(saProtectArr)) AndAlso (Not IsNothing(saPasswordArr)) AndAlso (CType(saProtectArr(0), Boolean)) Then
       Dim sPassword As String
 
       sPassword = oTools.pGet_Password("Password Required", "Please enter the required password:", "*")
@@ -172,10 +172,10 @@ Public Class frmMain
   End Sub
 
   Private Sub picConfig_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles picConfig.DoubleClick
-    Dim saFileArr() As String = oTools.pGet_Ini_Values("kitmanselect.ini", "ProtectConfig")
+    Dim saProtectArr() As String = oTools.pGet_Ini_Values("kitmanselect.ini", "ProtectConfig")
     Dim saPasswordArr() As String = oTools.pGet_Ini_Values("kitmanselect.ini", "ProtectConfigPassword")
 
-    If (Not IsNothing(saFileArr)) AndAlso (Not IsNothing(saPasswordArr)) AndAlso (CType(saFileArr(0), Boolean)) Then
+    If (Not IsNothing(saProtectArr)) AndAlso (Not IsNothing(saPasswordArr)) AndAlso (CType(saProtectArr(0), Boolean)) Then
       Dim sPassword As String
 
       sPassword = oTools.pGet_Password("Password Required", "Please enter the required password:", "*")
